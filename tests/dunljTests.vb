@@ -1,7 +1,3 @@
-Imports System.Reflection
-Imports System.Windows.Forms
-Imports Xunit
-
 Public Class dunljTests
 
     <Fact>
@@ -21,6 +17,128 @@ Public Class dunljTests
             Assert.Equal("6000", form.dunzhang.Text)
             Assert.Equal("583.28", form.linjia.Text)
             Assert.Equal("1.17", form.zhijia.Text)
+        End Using
+    End Sub
+
+    ''' <summary>Types text into a box a key at a time, as a user does after clearing it.</summary>
+    Private Shared Sub Type(box As TextBox, text As String)
+        box.Text = ""
+        For Each key As Char In text
+            box.Text &= key
+        Next
+    End Sub
+
+    Private Shared Sub AssertResults(form As dunlj, linzhong As String, dunlin As String, dunzhang As String)
+        Assert.Equal(linzhong, form.linzhong.Text)
+        Assert.Equal(dunlin, form.dunlin.Text)
+        Assert.Equal(dunzhang, form.dunzhang.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PickingAPaperSize()
+        Using form As New dunlj()
+            form.Show()
+            form.guige.SelectedItem = "正度"
+            Assert.Equal("1092", form.line1.Text)
+            Assert.Equal("787", form.weight1.Text)
+            Assert.False(form.line1.Enabled)
+            Assert.False(form.weight1.Enabled)
+            AssertResults(form, "67.46", "14.82", "7410")
+            Assert.Equal("472.24", form.linjia.Text)
+            Assert.Equal("0.94", form.zhijia.Text)
+
+            form.guige.SelectedItem = "其它"
+            Assert.Equal("", form.line1.Text)
+            Assert.Equal("", form.weight1.Text)
+            Assert.True(form.line1.Enabled)
+            Assert.True(form.weight1.Enabled)
+            AssertResults(form, "", "", "")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PickingAGramWeight()
+        Using form As New dunlj()
+            form.Show()
+            form.guige.SelectedItem = "正度"
+            form.kezhong.SelectedItem = "80g"
+            Assert.Equal("80g", form.kezhong2.Text)
+            Assert.False(form.kezhong2.Enabled)
+            AssertResults(form, "34.38", "29.09", "14545")
+            Assert.Equal("240.63", form.linjia.Text)
+            Assert.Equal("0.48", form.zhijia.Text)
+
+            form.kezhong.SelectedItem = "其它"
+            Assert.True(form.kezhong2.Enabled)
+            AssertResults(form, "", "", "")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TypingOwnSizeAndGramWeight()
+        Using form As New dunlj()
+            form.Show()
+            form.guige.SelectedItem = "其它"
+            form.kezhong.SelectedItem = "其它"
+            Type(form.kezhong2, "80")
+            Type(form.weight1, "700")
+            Type(form.line1, "1000")
+            AssertResults(form, "28", "35.71", "17855")
+            Assert.Equal("196.00", form.linjia.Text)
+            Assert.Equal("0.39", form.zhijia.Text)
+
+            Type(form.kezhong2, "90")
+            AssertResults(form, "31.5", "31.75", "15875")
+            Assert.Equal("220.50", form.linjia.Text)
+            Assert.Equal("0.44", form.zhijia.Text)
+
+            Type(form.weight1, "")
+            AssertResults(form, "31.5", "31.75", "15875")
+            Type(form.weight1, "600")
+            AssertResults(form, "27", "37.04", "18520")
+        End Using
+    End Sub
+
+    ''' <summary>A new form, shown, with 正度 and 80g picked.</summary>
+    Private Shared Function ZhengduAt80g() As dunlj
+        Dim form As New dunlj()
+        form.Show()
+        form.guige.SelectedItem = "正度"
+        form.kezhong.SelectedItem = "80g"
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub TypingATonPrice()
+        Using form As dunlj = ZhengduAt80g()
+            Type(form.dunjia, "6000")
+            Assert.Equal("206.26", form.linjia.Text)
+            Assert.Equal("0.41", form.zhijia.Text)
+            Assert.Equal("6000", form.dunjia.Text)
+
+            Type(form.dunjia, "")
+            Assert.Equal("0.00", form.linjia.Text)
+            Assert.Equal("0.00", form.zhijia.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TypingAReamPrice()
+        Using form As dunlj = ZhengduAt80g()
+            Type(form.linjia, "300")
+            Assert.Equal("0.60", form.zhijia.Text)
+            Assert.Equal("8727.00", form.dunjia.Text)
+            Assert.Equal("300", form.linjia.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TypingASheetPrice()
+        Using form As dunlj = ZhengduAt80g()
+            Type(form.zhijia, "0.8")
+            Assert.Equal("400", form.linjia.Text)
+            Assert.Equal("11636.00", form.dunjia.Text)
+            Assert.Equal("0.8", form.zhijia.Text)
         End Using
     End Sub
 
