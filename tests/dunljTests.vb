@@ -20,6 +20,24 @@ Public Class dunljTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub StartOpensTheCalculatorAsMainWindow()
+        Dim opened As Form = Nothing
+        Dim closeFirstWindow As EventHandler = Sub()
+                                                   If opened Is Nothing AndAlso Application.OpenForms.Count > 0 Then
+                                                       opened = Application.OpenForms(0)
+                                                       opened.Close()
+                                                   End If
+                                               End Sub
+        AddHandler Application.Idle, closeFirstWindow
+        Try
+            GetType(dunlj).Assembly.EntryPoint.Invoke(Nothing, {New String() {}})
+        Finally
+            RemoveHandler Application.Idle, closeFirstWindow
+        End Try
+        Assert.IsType(Of dunlj)(opened)
+    End Sub
+
     ''' <summary>Types text into a box a key at a time, as a user does after clearing it.</summary>
     Private Shared Sub Type(box As TextBox, text As String)
         box.Text = ""
