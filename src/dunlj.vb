@@ -5,7 +5,9 @@
 Public Class dunlj
     ''' <summary>
     ''' A value of 2 in a1, b1 or c1 tells the dunjia, linjia or zhijia handler to skip one change
-    ''' that code is about to make. Each handler resets its own flag to 1 afterwards.
+    ''' that code is about to make. Each handler resets its own flag to 1 afterwards, and the code
+    ''' that set it does so too once its writes are done, as a write that leaves the text unchanged
+    ''' fires no handler.
     ''' </summary>
     Public a1 As Single
     Public b1 As Single
@@ -73,6 +75,8 @@ Public Class dunlj
             ' sheet.
             linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
             zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
+            c1 = 1
+            b1 = 1
 
         End If
     End Sub
@@ -110,6 +114,8 @@ Public Class dunlj
                     b1 = 2
                     linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
                     zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
+                    c1 = 1
+                    b1 = 1
                 End If
         End Select
 
@@ -137,6 +143,8 @@ Public Class dunlj
                 b1 = 2
                 linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
                 zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
+                c1 = 1
+                b1 = 1
             End If
         End If
     End Sub
@@ -155,6 +163,8 @@ Public Class dunlj
                 b1 = 2
                 linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
                 zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
+                c1 = 1
+                b1 = 1
 
             End If
         End If
@@ -174,6 +184,8 @@ Public Class dunlj
                 b1 = 2
                 linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
                 zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
+                c1 = 1
+                b1 = 1
                 
             End If
         End If
@@ -190,6 +202,8 @@ Public Class dunlj
             b1 = 2
             linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
             zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
+            c1 = 1
+            b1 = 1
 
         End If
 
@@ -207,6 +221,8 @@ Public Class dunlj
                 ' The ton price is sheets per ton × sheet price, so it depends on dunzhang already
                 ' being filled.
                 dunjia.Text = Format(Val(dunzhang.Text.Trim()) * Val(zhijia.Text.Trim()), "#0.00")
+                a1 = 1
+                b1 = 1
             End If
         End If
         c1 = 1
@@ -224,6 +240,8 @@ Public Class dunlj
                 ' derived from that rounded sheet price.
                 zhijia.Text = Format(Val(linjia.Text.Trim()) / 500, "#0.00")
                 dunjia.Text = Format(Val(dunzhang.Text.Trim()) * Val(zhijia.Text.Trim()), "#0.00")
+                a1 = 1
+                c1 = 1
 
             End If
 

@@ -46,6 +46,15 @@ Public Class dunljTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' A ream price pasted in one step still gives its sheet price, even when the edit before it
+    ''' left the price boxes' text unchanged.
+    ''' </summary>
+    Private Shared Sub AssertPastedReamPriceIsTaken(form As dunlj)
+        form.linjia.Text = "300"
+        Assert.Equal("0.60", form.zhijia.Text)
+    End Sub
+
     Private Shared Sub AssertResults(form As dunlj, linzhong As String, dunlin As String, dunzhang As String)
         Assert.Equal(linzhong, form.linzhong.Text)
         Assert.Equal(dunlin, form.dunlin.Text)
@@ -64,6 +73,7 @@ Public Class dunljTests
             AssertResults(form, "67.46", "14.82", "7410")
             Assert.Equal("472.24", form.linjia.Text)
             Assert.Equal("0.94", form.zhijia.Text)
+            AssertPastedReamPriceIsTaken(form)
 
             form.guige.SelectedItem = "其它"
             Assert.Equal("", form.line1.Text)
@@ -85,6 +95,7 @@ Public Class dunljTests
             AssertResults(form, "34.38", "29.09", "14545")
             Assert.Equal("240.63", form.linjia.Text)
             Assert.Equal("0.48", form.zhijia.Text)
+            AssertPastedReamPriceIsTaken(form)
 
             form.kezhong.SelectedItem = "其它"
             Assert.True(form.kezhong2.Enabled)
@@ -109,11 +120,18 @@ Public Class dunljTests
             AssertResults(form, "31.5", "31.75", "15875")
             Assert.Equal("220.50", form.linjia.Text)
             Assert.Equal("0.44", form.zhijia.Text)
+            form.kezhong2.Text &= "g"
+            AssertPastedReamPriceIsTaken(form)
 
             Type(form.weight1, "")
             AssertResults(form, "31.5", "31.75", "15875")
             Type(form.weight1, "600")
             AssertResults(form, "27", "37.04", "18520")
+            form.weight1.Text &= "."
+            AssertPastedReamPriceIsTaken(form)
+            form.line1.Text &= "."
+            form.zhijia.Text = "0.7"
+            Assert.Equal("350", form.linjia.Text)
         End Using
     End Sub
 
@@ -133,6 +151,8 @@ Public Class dunljTests
             Assert.Equal("206.26", form.linjia.Text)
             Assert.Equal("0.41", form.zhijia.Text)
             Assert.Equal("6000", form.dunjia.Text)
+            form.dunjia.Text &= "."
+            AssertPastedReamPriceIsTaken(form)
 
             Type(form.dunjia, "")
             Assert.Equal("0.00", form.linjia.Text)
@@ -147,6 +167,9 @@ Public Class dunljTests
             Assert.Equal("0.60", form.zhijia.Text)
             Assert.Equal("8727.00", form.dunjia.Text)
             Assert.Equal("300", form.linjia.Text)
+            form.linjia.Text &= "."
+            form.zhijia.Text = "0.7"
+            Assert.Equal("350", form.linjia.Text)
         End Using
     End Sub
 
@@ -157,6 +180,8 @@ Public Class dunljTests
             Assert.Equal("400", form.linjia.Text)
             Assert.Equal("11636.00", form.dunjia.Text)
             Assert.Equal("0.8", form.zhijia.Text)
+            form.zhijia.Text &= "0"
+            AssertPastedReamPriceIsTaken(form)
         End Using
     End Sub
 
