@@ -27,9 +27,9 @@ Partial Class dunlj
         Me.Label16 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.weight1 = New System.Windows.Forms.TextBox()
+        Me.kuandu = New System.Windows.Forms.TextBox()
         Me.kezhong2 = New System.Windows.Forms.TextBox()
-        Me.line1 = New System.Windows.Forms.TextBox()
+        Me.changdu = New System.Windows.Forms.TextBox()
         Me.kezhong = New System.Windows.Forms.ComboBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.guige = New System.Windows.Forms.ComboBox()
@@ -64,9 +64,9 @@ Partial Class dunlj
         Me.GroupBox3.Controls.Add(Me.Label16)
         Me.GroupBox3.Controls.Add(Me.Label15)
         Me.GroupBox3.Controls.Add(Me.Label14)
-        Me.GroupBox3.Controls.Add(Me.weight1)
+        Me.GroupBox3.Controls.Add(Me.kuandu)
         Me.GroupBox3.Controls.Add(Me.kezhong2)
-        Me.GroupBox3.Controls.Add(Me.line1)
+        Me.GroupBox3.Controls.Add(Me.changdu)
         Me.GroupBox3.Controls.Add(Me.kezhong)
         Me.GroupBox3.Controls.Add(Me.Label2)
         Me.GroupBox3.Controls.Add(Me.guige)
@@ -110,14 +110,14 @@ Partial Class dunlj
         Me.Label14.Text = "x"
         Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'weight1
+        'kuandu
         '
-        Me.weight1.Location = New System.Drawing.Point(186, 12)
-        Me.weight1.Name = "weight1"
-        Me.weight1.Size = New System.Drawing.Size(50, 21)
-        Me.weight1.TabIndex = 10
-        Me.weight1.Text = "889"
-        Me.weight1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.kuandu.Location = New System.Drawing.Point(186, 12)
+        Me.kuandu.Name = "kuandu"
+        Me.kuandu.Size = New System.Drawing.Size(50, 21)
+        Me.kuandu.TabIndex = 10
+        Me.kuandu.Text = "889"
+        Me.kuandu.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'kezhong2
         '
@@ -128,14 +128,14 @@ Partial Class dunlj
         Me.kezhong2.Text = "157"
         Me.kezhong2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'line1
+        'changdu
         '
-        Me.line1.Location = New System.Drawing.Point(121, 12)
-        Me.line1.Name = "line1"
-        Me.line1.Size = New System.Drawing.Size(50, 21)
-        Me.line1.TabIndex = 7
-        Me.line1.Text = "1194"
-        Me.line1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.changdu.Location = New System.Drawing.Point(121, 12)
+        Me.changdu.Name = "changdu"
+        Me.changdu.Size = New System.Drawing.Size(50, 21)
+        Me.changdu.TabIndex = 7
+        Me.changdu.Text = "1194"
+        Me.changdu.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'kezhong
         '
@@ -424,9 +424,9 @@ Partial Class dunlj
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents weight1 As System.Windows.Forms.TextBox
+    Friend WithEvents kuandu As System.Windows.Forms.TextBox
     Friend WithEvents kezhong2 As System.Windows.Forms.TextBox
-    Friend WithEvents line1 As System.Windows.Forms.TextBox
+    Friend WithEvents changdu As System.Windows.Forms.TextBox
     Friend WithEvents kezhong As System.Windows.Forms.ComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents guige As System.Windows.Forms.ComboBox

@@ -14,8 +14,9 @@ Public Class dunlj
     Public c1 As Single
 
     ''' <summary>
-    ''' Setting line1 and weight1 below fires their TextChanged handlers with one new and one old
-    ''' dimension. The full recalculation at the end of this method runs after both are set.
+    ''' Setting changdu (length) and kuandu (width) below fires their TextChanged handlers with one
+    ''' new and one old dimension. The full recalculation at the end of this method runs after both
+    ''' are set.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles guige.SelectedIndexChanged
 
@@ -23,30 +24,30 @@ Public Class dunlj
         Select Case guige.Text
 
             Case "大度"
-                line1.Text = "1194"
-                weight1.Text = "889"
-                line1.Enabled = "False"
-                weight1.Enabled = "false"
+                changdu.Text = "1194"
+                kuandu.Text = "889"
+                changdu.Enabled = "False"
+                kuandu.Enabled = "false"
             Case "正度"
-                line1.Text = "1092"
-                weight1.Text = "787"
-                line1.Enabled = "False"
-                weight1.Enabled = "false"
+                changdu.Text = "1092"
+                kuandu.Text = "787"
+                changdu.Enabled = "False"
+                kuandu.Enabled = "false"
             Case "特965"
-                line1.Text = "965"
-                weight1.Text = "635"
-                line1.Enabled = "False"
-                weight1.Enabled = "false"
+                changdu.Text = "965"
+                kuandu.Text = "635"
+                changdu.Enabled = "False"
+                kuandu.Enabled = "false"
             Case "特1250"
-                line1.Text = "1250"
-                weight1.Text = "889"
-                line1.Enabled = "False"
-                weight1.Enabled = "false"
+                changdu.Text = "1250"
+                kuandu.Text = "889"
+                changdu.Enabled = "False"
+                kuandu.Enabled = "false"
             Case Else
-                line1.Text = ""
-                weight1.Text = ""
-                line1.Enabled = "true"
-                weight1.Enabled = "true"
+                changdu.Text = ""
+                kuandu.Text = ""
+                changdu.Enabled = "true"
+                kuandu.Enabled = "true"
 
         End Select
 
@@ -57,8 +58,8 @@ Public Class dunlj
         Else
             ' Ream weight in kg is length m × width m × gsm / 1000 × 500 sheets. For example,
             ' 1.194 × 0.889 × 0.157 × 500 ≈ 83.33 kg.
-            linzhong.Text = Format((((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, ".##")
-            dunlin.Text = Format(1000 / (((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, ".##")
+            linzhong.Text = Format((((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, ".##")
+            dunlin.Text = Format(1000 / (((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, ".##")
             ' Sheets per ton are built from the rounded reams-per-ton text, so they carry that
             ' rounding.
             dunzhang.Text = dunlin.Text * 500
@@ -73,7 +74,7 @@ Public Class dunlj
             ' The ton price / 1000 gives the price per kg, which is multiplied by the ream weight.
             ' For example, 7000 / 1000 × 83.325 ≈ 583.28 per ream and 583.28 / 500 ≈ 1.17 per
             ' sheet.
-            linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
+            linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(changdu.Text.Trim()) / 1000) * Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
             zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
             c1 = 1
             b1 = 1
@@ -104,15 +105,15 @@ Public Class dunlj
                     dunlin.Text = ""
                     dunzhang.Text = ""
                 Else
-                    linzhong.Text = Format((((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, ".##")
-                    dunlin.Text = Format(1000 / (((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, ".##")
+                    linzhong.Text = Format((((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, ".##")
+                    dunlin.Text = Format(1000 / (((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, ".##")
                     dunzhang.Text = dunlin.Text * 500
                 End If
 
                 If dunjia.Text <> "" Then
                     c1 = 2
                     b1 = 2
-                    linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
+                    linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(changdu.Text.Trim()) / 1000) * Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
                     zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
                     c1 = 1
                     b1 = 1
@@ -129,19 +130,19 @@ Public Class dunlj
 
     End Sub
 
-    Private Sub line1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles line1.TextChanged
+    Private Sub changdu_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changdu.TextChanged
 
         ' An empty dimension or gram weight leaves the previous results untouched.
-        If line1.Text <> "" And weight1.Text <> "" And kezhong2.Text <> "" Then
+        If changdu.Text <> "" And kuandu.Text <> "" And kezhong2.Text <> "" Then
 
 
-            linzhong.Text = Format((((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, ".##")
-            dunlin.Text = Format(1000 / (((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, ".##")
+            linzhong.Text = Format((((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, ".##")
+            dunlin.Text = Format(1000 / (((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, ".##")
             dunzhang.Text = dunlin.Text * 500
             If dunjia.Text <> "" Then
                 c1 = 2
                 b1 = 2
-                linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
+                linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(changdu.Text.Trim()) / 1000) * Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
                 zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
                 c1 = 1
                 b1 = 1
@@ -150,18 +151,18 @@ Public Class dunlj
     End Sub
 
 
-    Private Sub weight1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles weight1.TextChanged
+    Private Sub kuandu_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kuandu.TextChanged
 
-        If line1.Text <> "" And weight1.Text <> "" And kezhong2.Text <> "" Then
+        If changdu.Text <> "" And kuandu.Text <> "" And kezhong2.Text <> "" Then
 
 
-            linzhong.Text = Format((((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, ".##")
-            dunlin.Text = Format(1000 / (((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, ".##")
+            linzhong.Text = Format((((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, ".##")
+            dunlin.Text = Format(1000 / (((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, ".##")
             dunzhang.Text = dunlin.Text * 500
             If dunjia.Text <> "" Then
                 c1 = 2
                 b1 = 2
-                linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
+                linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(changdu.Text.Trim()) / 1000) * Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
                 zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
                 c1 = 1
                 b1 = 1
@@ -172,17 +173,17 @@ Public Class dunlj
 
     Private Sub kezhong2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kezhong2.TextChanged
 
-        If line1.Text <> "" And weight1.Text <> "" And kezhong2.Text <> "" Then
+        If changdu.Text <> "" And kuandu.Text <> "" And kezhong2.Text <> "" Then
 
-            linzhong.Text = Format((((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, "#0.##")
-            dunlin.Text = Format(1000 / (((Val(line1.Text.Trim()) / 1000) * (Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, "#0.##")
+            linzhong.Text = Format((((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500, "#0.##")
+            dunlin.Text = Format(1000 / (((Val(changdu.Text.Trim()) / 1000) * (Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) / 500, "#0.##")
             dunzhang.Text = dunlin.Text * 500
 
             If dunjia.Text <> "" Then
 
                 c1 = 2
                 b1 = 2
-                linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
+                linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(changdu.Text.Trim()) / 1000) * Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
                 zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
                 c1 = 1
                 b1 = 1
@@ -200,7 +201,7 @@ Public Class dunlj
 
             c1 = 2
             b1 = 2
-            linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(line1.Text.Trim()) / 1000) * Val(weight1.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
+            linjia.Text = Format(((((Val(dunjia.Text.Trim()) / 1000) * ((Val(changdu.Text.Trim()) / 1000) * Val(kuandu.Text.Trim()) / 1000)) * (Val(kezhong2.Text.Trim()) / 1000)) * 500), "#0.00")
             zhijia.Text = Format((Val(linjia.Text.Trim()) / 500), "#0.00")
             c1 = 1
             b1 = 1

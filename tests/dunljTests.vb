@@ -6,10 +6,10 @@ Public Class dunljTests
             form.Show()
             Assert.Equal("吨价,令价,纸价,令重,令/吨计算器", form.Text)
             Assert.Equal("大度", form.guige.Text)
-            Assert.Equal("1194", form.line1.Text)
-            Assert.Equal("889", form.weight1.Text)
-            Assert.False(form.line1.Enabled)
-            Assert.False(form.weight1.Enabled)
+            Assert.Equal("1194", form.changdu.Text)
+            Assert.Equal("889", form.kuandu.Text)
+            Assert.False(form.changdu.Enabled)
+            Assert.False(form.kuandu.Enabled)
             Assert.Equal(157, Val(form.kezhong2.Text))
             Assert.Equal("7000", form.dunjia.Text)
             Assert.Equal("83.33", form.linzhong.Text)
@@ -66,20 +66,20 @@ Public Class dunljTests
         Using form As New dunlj()
             form.Show()
             form.guige.SelectedItem = "正度"
-            Assert.Equal("1092", form.line1.Text)
-            Assert.Equal("787", form.weight1.Text)
-            Assert.False(form.line1.Enabled)
-            Assert.False(form.weight1.Enabled)
+            Assert.Equal("1092", form.changdu.Text)
+            Assert.Equal("787", form.kuandu.Text)
+            Assert.False(form.changdu.Enabled)
+            Assert.False(form.kuandu.Enabled)
             AssertResults(form, "67.46", "14.82", "7410")
             Assert.Equal("472.24", form.linjia.Text)
             Assert.Equal("0.94", form.zhijia.Text)
             AssertPastedReamPriceIsTaken(form)
 
             form.guige.SelectedItem = "其它"
-            Assert.Equal("", form.line1.Text)
-            Assert.Equal("", form.weight1.Text)
-            Assert.True(form.line1.Enabled)
-            Assert.True(form.weight1.Enabled)
+            Assert.Equal("", form.changdu.Text)
+            Assert.Equal("", form.kuandu.Text)
+            Assert.True(form.changdu.Enabled)
+            Assert.True(form.kuandu.Enabled)
             AssertResults(form, "", "", "")
         End Using
     End Sub
@@ -110,8 +110,8 @@ Public Class dunljTests
             form.guige.SelectedItem = "其它"
             form.kezhong.SelectedItem = "其它"
             Type(form.kezhong2, "80")
-            Type(form.weight1, "700")
-            Type(form.line1, "1000")
+            Type(form.kuandu, "700")
+            Type(form.changdu, "1000")
             AssertResults(form, "28", "35.71", "17855")
             Assert.Equal("196.00", form.linjia.Text)
             Assert.Equal("0.39", form.zhijia.Text)
@@ -123,13 +123,13 @@ Public Class dunljTests
             form.kezhong2.Text &= "g"
             AssertPastedReamPriceIsTaken(form)
 
-            Type(form.weight1, "")
+            Type(form.kuandu, "")
             AssertResults(form, "31.5", "31.75", "15875")
-            Type(form.weight1, "600")
+            Type(form.kuandu, "600")
             AssertResults(form, "27", "37.04", "18520")
-            form.weight1.Text &= "."
+            form.kuandu.Text &= "."
             AssertPastedReamPriceIsTaken(form)
-            form.line1.Text &= "."
+            form.changdu.Text &= "."
             form.zhijia.Text = "0.7"
             Assert.Equal("350", form.linjia.Text)
         End Using
