@@ -26,28 +26,28 @@ Public Class dunlj
             Case "大度"
                 changdu.Text = "1194"
                 kuandu.Text = "889"
-                changdu.Enabled = "False"
-                kuandu.Enabled = "false"
+                changdu.Enabled = False
+                kuandu.Enabled = False
             Case "正度"
                 changdu.Text = "1092"
                 kuandu.Text = "787"
-                changdu.Enabled = "False"
-                kuandu.Enabled = "false"
+                changdu.Enabled = False
+                kuandu.Enabled = False
             Case "特965"
                 changdu.Text = "965"
                 kuandu.Text = "635"
-                changdu.Enabled = "False"
-                kuandu.Enabled = "false"
+                changdu.Enabled = False
+                kuandu.Enabled = False
             Case "特1250"
                 changdu.Text = "1250"
                 kuandu.Text = "889"
-                changdu.Enabled = "False"
-                kuandu.Enabled = "false"
+                changdu.Enabled = False
+                kuandu.Enabled = False
             Case Else
                 changdu.Text = ""
                 kuandu.Text = ""
-                changdu.Enabled = "true"
-                kuandu.Enabled = "true"
+                changdu.Enabled = True
+                kuandu.Enabled = True
 
         End Select
 
@@ -88,7 +88,7 @@ Public Class dunlj
                 ' Writing kezhong2 fires kezhong2_TextChanged, which fills the results. The
                 ' clearing that follows must come after it.
                 kezhong2.Text = " "
-                kezhong2.Enabled = "true"
+                kezhong2.Enabled = True
                 linzhong.Text = ""
                 dunlin.Text = ""
                 dunzhang.Text = ""
@@ -98,7 +98,7 @@ Public Class dunlj
                 ' This copies text such as "157g". Val reads digits up to the first non-numeric
                 ' character, so it yields 157.
                 kezhong2.Text = kezhong.Text
-                kezhong2.Enabled = "False"
+                kezhong2.Enabled = False
 
                 If guige.Text = "其它" Or kezhong.Text = "其它" Then
                     linzhong.Text = ""
