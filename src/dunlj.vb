@@ -18,7 +18,7 @@ Public Class dunlj
     ''' new and one old dimension. The full recalculation at the end of this method runs after both
     ''' are set.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles guige.SelectedIndexChanged
+    Private Sub guige_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles guige.SelectedIndexChanged
 
 
         Select Case guige.Text
